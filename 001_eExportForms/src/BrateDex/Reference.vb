@@ -14,6 +14,85 @@ Namespace BrateDex
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Web.Services.WebServiceBindingAttribute(Name:="SerCBMSoap", [Namespace]:="http://tempuri.org/")>  _
+    Partial Public Class SerCBM
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+        
+        '''<remarks/>
+        Public Sub New()
+            MyBase.New
+            Me.Url = Global.eExportForms.My.MySettings.Default.eExportForms_BrateDex_SerCBM
+        End Sub
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/InsertTSSUserWithProduct", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function InsertTSSUserWithProduct(ByVal UserEmail As String, ByVal UserPass As String, ByVal DisplayName As String, ByVal ProductName As String) As System.Data.DataSet
+            Dim results() As Object = Me.Invoke("InsertTSSUserWithProduct", New Object() {UserEmail, UserPass, DisplayName, ProductName})
+            Return CType(results(0),System.Data.DataSet)
+        End Function
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/UserVerificationWithProduct", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function UserVerificationWithProduct(ByVal UserEmail As String, ByVal UserPass As String, ByVal ProductName As String) As System.Data.DataSet
+            Dim results() As Object = Me.Invoke("UserVerificationWithProduct", New Object() {UserEmail, UserPass, ProductName})
+            Return CType(results(0),System.Data.DataSet)
+        End Function
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/ForgetPasswordWithProduct", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function ForgetPasswordWithProduct(ByVal UserEmail As String, ByVal ProductName As String) As System.Data.DataSet
+            Dim results() As Object = Me.Invoke("ForgetPasswordWithProduct", New Object() {UserEmail, ProductName})
+            Return CType(results(0),System.Data.DataSet)
+        End Function
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/SaveAndValidateProcessor", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function SaveAndValidateProcessor(ByVal UserID As Decimal, ByVal VolSerial As String, ByVal MacID As String, ByVal ProcID As String, ByVal SysName As String) As System.Data.DataSet
+            Dim results() As Object = Me.Invoke("SaveAndValidateProcessor", New Object() {UserID, VolSerial, MacID, ProcID, SysName})
+            Return CType(results(0),System.Data.DataSet)
+        End Function
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Web.Services.WebServiceBindingAttribute(Name:="SerZENREMEXSoap", [Namespace]:="http://tempuri.org/")>  _
+    Partial Public Class SerZENREMEX
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+        
+        '''<remarks/>
+        Public Sub New()
+            MyBase.New
+            Me.Url = Global.eExportForms.My.MySettings.Default.eExportForms_BrateDex_SerZENREMEX
+        End Sub
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/ReadUserTable", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function ReadUserTable(ByVal UserEmail As String) As System.Data.DataSet
+            Dim results() As Object = Me.Invoke("ReadUserTable", New Object() {UserEmail})
+            Return CType(results(0),System.Data.DataSet)
+        End Function
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/ReSendVerificationEmailProductWise", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function ReSendVerificationEmailProductWise(ByVal UserEmail As String, ByVal ProductName As String) As System.Data.DataSet
+            Dim results() As Object = Me.Invoke("ReSendVerificationEmailProductWise", New Object() {UserEmail, ProductName})
+            Return CType(results(0),System.Data.DataSet)
+        End Function
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/VerifyUser", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function VerifyUser(ByVal UserEmail As String, ByVal ActivationCode As String) As System.Data.DataSet
+            Dim results() As Object = Me.Invoke("VerifyUser", New Object() {UserEmail, ActivationCode})
+            Return CType(results(0),System.Data.DataSet)
+        End Function
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
     Public Class InsertTSSUserWithProductCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
