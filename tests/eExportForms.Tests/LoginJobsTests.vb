@@ -46,6 +46,16 @@ Public Class LoginJobsTests
         Assert.Equal("secret", Login.TxtPassword.Text)
         Dim Stored = GetSetting("eExport", "Login", "UserPass", "")
         Assert.Equal("secret", Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(Stored), Nothing, DataProtectionScope.CurrentUser)))
+
+        ' The next start reads the protected form back.
+        Dim Again As New FrmOnlineLogin
+        Run(Sub() Again.ShowDialog(),
+            Sub()
+                WaitFor(Function() Again.TxtEmail.Enabled)
+                Again.Close()
+            End Sub)
+        Assert.Equal("secret", Again.TxtPassword.Text)
+        Assert.Equal(Stored, GetSetting("eExport", "Login", "UserPass", ""))
     End Sub
 
     <Fact>
