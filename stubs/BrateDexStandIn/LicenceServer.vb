@@ -46,8 +46,9 @@ Public Module LicenceServer
             Dim Method As XmlNode = Request.GetElementsByTagName("Body", SoapNamespace)(0).SelectSingleNode("*")
 
             Dim Refusal As New DataSet
-            Refusal.Tables.Add("ErrorTable").Columns.Add("ErrorDesc")
-            Refusal.Tables("ErrorTable").Rows.Add("The licence server refused " & Method.LocalName & ".")
+            Dim ErrorTable As DataTable = Refusal.Tables.Add("ErrorTable")
+            ErrorTable.Columns.Add("ErrorDesc")
+            ErrorTable.Rows.Add("The licence server refused " & Method.LocalName & ".")
 
             Context.Response.ContentType = "text/xml; charset=utf-8"
             Using Writer As XmlWriter = XmlWriter.Create(Context.Response.OutputStream, New XmlWriterSettings With {.Encoding = New Text.UTF8Encoding(False)})

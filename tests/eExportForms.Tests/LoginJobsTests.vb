@@ -168,8 +168,10 @@ Public Class LoginJobsTests
         Assert.True(Setup.HasExited)
     End Sub
 
+    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
     Private Shared Function CallPrivate(ByVal Login As FrmOnlineLogin, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return GetType(FrmOnlineLogin).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Login, Args)
+        Return GetType(FrmOnlineLogin).GetMethod(Name, Hidden).Invoke(Login, Args)
     End Function
 
     ''' <summary>
@@ -180,7 +182,7 @@ Public Class LoginJobsTests
     Public Sub RecordDaysLeftAndSubscriptionBehindTheCheck()
         Dim Login As New FrmOnlineLogin
         Assert.Equal("", CallPrivate(Login, "ReturnStrFromTable", "2"))
-        Dim Users = DirectCast(GetType(FrmOnlineLogin).GetField("UserTable", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Login), DataTable)
+        Dim Users = DirectCast(GetType(FrmOnlineLogin).GetField("UserTable", Hidden).GetValue(Login), DataTable)
         For Each Name In {"UserID", "UserEmail", "DisplayName", "IsPaid", "SubStartDate", "SubEndDate", "CurDate", "UniqueID", "AllowedProc", "MaxAllowedProc"}
             Users.Columns.Add(Name)
         Next
@@ -189,7 +191,7 @@ Public Class LoginJobsTests
         Procs.Columns.Add("ProcID")
         Procs.Rows.Add("P1")
         Procs.Rows.Add("P2")
-        GetType(FrmOnlineLogin).GetField("ProcTable", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Login, Procs)
+        GetType(FrmOnlineLogin).GetField("ProcTable", Hidden).SetValue(Login, Procs)
 
         Dim Day = Function(Y As Integer, M As Integer, D As Integer) New Date(Y, M, D).ToString("dd/MMM/yyyy")
         Assert.Equal({"2", "7", "user@example.com", "User", "True", Day(2026, 1, 1), Day(2026, 3, 25), Day(2026, 3, 10), "U1", "3", "4", "2"},

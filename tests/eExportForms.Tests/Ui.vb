@@ -49,14 +49,14 @@ Public Module Ui
         AddHandler Tick.Tick, _
             Sub()
                 If Application.OpenForms.Count = 0 Then Exit Sub
-                Dim Top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                If Top.GetType.Name.Contains("MessageBox") Then
-                    Texts.Add(CStr(Top.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Top)))
-                    Top.Close()
+                Dim Shown As Form = Top()
+                If Shown.GetType.Name.Contains("MessageBox") Then
+                    Texts.Add(CStr(Shown.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Shown)))
+                    Shown.Close()
                 ElseIf Pending.Count > 0 And Not Posted Then
                     Dim StepToRun As Action = Pending.Dequeue()
                     Posted = True
-                    Top.BeginInvoke(New Action( _
+                    Shown.BeginInvoke(New Action( _
                         Sub()
                             Posted = False
                             Try
