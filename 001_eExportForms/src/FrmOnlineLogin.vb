@@ -226,7 +226,9 @@ Public Class FrmOnlineLogin
     Private Function IsFirstTimeRunning() As Boolean
         Dim chkFirstTime As String = ""
         Try
-            chkFirstTime = My.Computer.Registry.CurrentUser.OpenSubKey("Software").OpenSubKey("pritador").GetValue("FirstTime").ToString
+            Using SoftwareKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software"), PritadorKey As Microsoft.Win32.RegistryKey = SoftwareKey.OpenSubKey("pritador")
+                chkFirstTime = PritadorKey.GetValue("FirstTime").ToString
+            End Using
             If chkFirstTime = "" Then
                 Return True
             ElseIf chkFirstTime.ToUpper = "true".ToUpper Then
@@ -539,6 +541,7 @@ Public Class FrmOnlineLogin
                 UserActivate.PassUserEmail = UserEmail
                 UserActivate.ShowDialog(Me)
             End If
+            UserActivate.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.Information, My.Resources.ProjectName)
         End Try

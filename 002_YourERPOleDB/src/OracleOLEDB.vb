@@ -17,7 +17,7 @@ Module OracleOLEDB
             If My.Application.CommandLineArgs.Count = 1 Then
                 If My.Application.CommandLineArgs.Item(0).ToString.ToUpper = "CONFIGURE_OLEDB" Then
                     If InstallConfigureOLEdb() Then
-                        ' FirstTime is cleared only after both scripts ran and PATH was updated.
+                        ' FirstTime is cleared only after both scripts succeeded and PATH was updated.
                         SetRegistryValuetrue()
                     Else
                         MsgBox("Unable to register oracle oledb driver.", MsgBoxStyle.Critical Or MsgBoxStyle.Information, "eExport")
@@ -67,6 +67,8 @@ Module OracleOLEDB
             InstallerPhysicalPath = ReturnShortPath(FilePath)
             'Here throught the Installer copy all the files
             FilePath = Path.Combine(Installer, "oledb")
+            ' The copy target must exist before its short path can be looked up.
+            Directory.CreateDirectory(FilePath)
             InstallBatch = ReturnShortPath(FilePath)
 
             Dim XcopyInfo As New ProcessStartInfo
@@ -78,6 +80,7 @@ Module OracleOLEDB
             ' Waiting makes sure the files are copied before configure.bat runs from the copied
             ' folder.
             XcopyProcess.WaitForExit()
+            If XcopyProcess.ExitCode <> 0 Then Return False
             XcopyProcess.Dispose()
 
             'Here installer execute the ConfigureOleDB
@@ -91,13 +94,14 @@ Module OracleOLEDB
             procInfo.WindowStyle = ProcessWindowStyle.Hidden
             Dim ConfigOleDBProcess As Process = Process.Start(procInfo)
             ConfigOleDBProcess.WaitForExit()
+            If ConfigOleDBProcess.ExitCode <> 0 Then Return False
             ConfigOleDBProcess.Dispose()
 
             Dim TNSPath As String = ""
             TNSPath = System.Environment.GetEnvironmentVariable("PATH", EnvironmentVariableTarget.Machine)
             ' Avoids a doubled separator when the machine PATH already ends in ";". For example,
             ' "C:\A;" becomes "C:\A;<oledb>\bin;<oledb>;" and "C:\A" gets the ";" added first.
-            If TNSPath.Trim.Substring((TNSPath.Length - 1), 1) = ";" Then
+            If TNSPath.Trim.EndsWith(";") Then
                 TNSPath = TNSPath & Path.Combine(InstallBatch, "bin") & ";" & InstallBatch & ";"
             Else
                 TNSPath = TNSPath & ";" & Path.Combine(InstallBatch, "bin") & ";" & InstallBatch & ";"

@@ -25,7 +25,10 @@ Public Class YourERPDriversTests
     <Fact>
     Public Sub OnlyConfigureOledbInAnyCaseTakesTheSetupPath()
         Assert.Contains("Northwind Systems Corporation", RunDrivers("other"))
+        If IO.Directory.Exists("oledb") Then IO.Directory.Delete("oledb", True)
         Assert.DoesNotContain("Northwind Systems Corporation", RunDrivers("configure_oledb"))
+        ' The copy target is made before its short path is looked up, so the path is not empty.
+        Assert.True(IO.Directory.Exists("oledb"))
     End Sub
 
 End Class
