@@ -168,8 +168,6 @@ Public Class LoginJobsTests
         Assert.True(Setup.HasExited)
     End Sub
 
-    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-
     Private Shared Function CallPrivate(ByVal Login As FrmOnlineLogin, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
         Return GetType(FrmOnlineLogin).GetMethod(Name, Hidden).Invoke(Login, Args)
     End Function

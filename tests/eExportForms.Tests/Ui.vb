@@ -13,6 +13,8 @@ Public Module Ui
 
     Private ReadOnly Server As Net.HttpListener = StartServer()
 
+    Public Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+
     Private Function StartServer() As Net.HttpListener
         Try
             Return BrateDexStandIn.LicenceServer.Start(BrateDexStandIn.LicenceServer.DefaultPrefix)
@@ -51,7 +53,7 @@ Public Module Ui
                 If Application.OpenForms.Count = 0 Then Exit Sub
                 Dim Shown As Form = Top()
                 If Shown.GetType.Name.Contains("MessageBox") Then
-                    Texts.Add(CStr(Shown.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Shown)))
+                    Texts.Add(CStr(Shown.GetType.GetField("msgbox_text", Hidden).GetValue(Shown)))
                     Shown.Close()
                 ElseIf Pending.Count > 0 And Not Posted Then
                     Dim StepToRun As Action = Pending.Dequeue()
@@ -86,11 +88,11 @@ Public Module Ui
     End Function
 
     Public Sub Click(ByVal Link As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Link, {New LinkLabelLinkClickedEventArgs(Link.Links(0))})
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Hidden).Invoke(Link, {New LinkLabelLinkClickedEventArgs(Link.Links(0))})
     End Sub
 
     Public Sub Press(ByVal Target As Form, ByVal Key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {New KeyEventArgs(Key)})
+        GetType(Control).GetMethod("OnKeyDown", Hidden).Invoke(Target, {New KeyEventArgs(Key)})
     End Sub
 
     ''' <summary>
