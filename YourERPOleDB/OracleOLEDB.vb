@@ -15,7 +15,7 @@ Module OracleOLEDB
             ' Setup runs only with exactly one argument, matched without regard to case. Anything
             ' else prints the banner.
             If My.Application.CommandLineArgs.Count = 1 Then
-                If My.Application.CommandLineArgs.Item(0).ToString.ToUpper = "CONFIGURE_OLEDB" Then
+                If My.Application.CommandLineArgs.Item(0).ToUpper = "CONFIGURE_OLEDB" Then
                     If InstallConfigureOLEdb() Then
                         ' FirstTime is cleared only after both scripts succeeded and PATH was updated.
                         SetRegistryValuetrue()
@@ -33,7 +33,7 @@ Module OracleOLEDB
                 Console.WriteLine("--------------------------------------------------------------------------------------")
             End If
         Catch exp As Exception
-            MsgBox(exp.Message.ToString, MsgBoxStyle.Information, "eExport")
+            MsgBox(exp.Message, MsgBoxStyle.Information, "eExport")
         End Try
     End Sub
 
@@ -43,7 +43,7 @@ Module OracleOLEDB
             My.Computer.Registry.CurrentUser.OpenSubKey("Software", True).OpenSubKey("pritador", True).SetValue("FirstTime", "false")
             Return True
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "eExport - Setting registry values")
+            MsgBox(ex.Message, MsgBoxStyle.Information, "eExport - Setting registry values")
             Return False
         End Try
     End Function
@@ -111,7 +111,7 @@ Module OracleOLEDB
             System.Environment.SetEnvironmentVariable("PATH", TNSPath, EnvironmentVariableTarget.Machine)
             Return True
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "eExport - Install Configure OLEdb")
+            MsgBox(ex.Message, MsgBoxStyle.Information, "eExport - Install Configure OLEdb")
             Return False
         End Try
     End Function
@@ -129,7 +129,7 @@ Module OracleOLEDB
                 Return ""
             End If
         Catch ex As Exception
-            Return "".ToString
+            Return ""
         End Try
         Return sb.ToString()
     End Function

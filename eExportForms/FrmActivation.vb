@@ -98,7 +98,7 @@ Public Class FrmActivation
 
             MsgBox("Verification email sent. Please check your inbox and enter activation code.", MsgBoxStyle.Information, My.Resources.ProjectName)
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, My.Resources.ProjectName)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, My.Resources.ProjectName)
         End Try
     End Sub
 

@@ -21,7 +21,7 @@ Public Class FrmForgetPassword
                 Exit Sub
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, My.Resources.ProjectName)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, My.Resources.ProjectName)
             Exit Sub
         End Try
 

@@ -86,7 +86,7 @@ Public Class FrmOnlineLogin
 
         ' System is not registered with given user id
         Dim TempProcRow As DataRow()
-        TempProcRow = ProcTable.Select("ProcID = '" & ProcID.ToString & "'")
+        TempProcRow = ProcTable.Select("ProcID = '" & ProcID & "'")
 
         ' A new machine is accepted only while the registered count is below MaxAllowedProc. For
         ' example, with a maximum of 3 and 3 rows it is refused. The form itself displays
@@ -164,7 +164,7 @@ Public Class FrmOnlineLogin
             SaveSetting("eExport", "Login", "UserPass", ProtectPass(TxtPassword.Text))
             Return True
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Information, My.Resources.ProjectName)
+            MsgBox(ex.Message, MsgBoxStyle.Information, My.Resources.ProjectName)
             Return False
         End Try
 
@@ -237,7 +237,7 @@ Public Class FrmOnlineLogin
                 Return False
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Information, My.Resources.ProjectName & "Is First Time Running")
+            MsgBox(ex.Message, MsgBoxStyle.Information, My.Resources.ProjectName & "Is First Time Running")
         End Try
 
     End Function
@@ -367,7 +367,7 @@ Public Class FrmOnlineLogin
 
             ' System is not registered with given user id
             Dim TempProcRow As DataRow()
-            TempProcRow = ProcTable.Select("ProcID = '" & ProcID.ToString & "'")
+            TempProcRow = ProcTable.Select("ProcID = '" & ProcID & "'")
 
             If TempProcRow.Length = 0 Then
                 'check for exhausted
@@ -543,7 +543,7 @@ Public Class FrmOnlineLogin
             End If
             UserActivate.Dispose()
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Information, My.Resources.ProjectName)
+            MsgBox(ex.Message, MsgBoxStyle.Information, My.Resources.ProjectName)
         End Try
 
     End Sub
@@ -606,7 +606,7 @@ Public Class FrmOnlineLogin
 
         ' System is not registered with given user id
         Dim TempProcRow As DataRow()
-        TempProcRow = ProcTable.Select("ProcID = '" & ProcID.ToString & "'")
+        TempProcRow = ProcTable.Select("ProcID = '" & ProcID & "'")
 
         If TempProcRow.Length = 0 Then
             'check for exhausted
@@ -643,7 +643,7 @@ Public Class FrmOnlineLogin
         Try
             _UserActivate.ShowDialog(Me)
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Information, My.Resources.ProjectName)
+            MsgBox(ex.Message, MsgBoxStyle.Information, My.Resources.ProjectName)
         End Try
 
     End Sub

@@ -58,7 +58,7 @@ Public Class FrmRegister
                 Exit Sub
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, My.Resources.ProjectName)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, My.Resources.ProjectName)
             Exit Sub
         End Try
 
