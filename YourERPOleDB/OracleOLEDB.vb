@@ -97,8 +97,7 @@ Module OracleOLEDB
             If ConfigOleDBProcess.ExitCode <> 0 Then Return False
             ConfigOleDBProcess.Dispose()
 
-            Dim TNSPath As String = ""
-            TNSPath = System.Environment.GetEnvironmentVariable("PATH", EnvironmentVariableTarget.Machine)
+            Dim TNSPath As String = System.Environment.GetEnvironmentVariable("PATH", EnvironmentVariableTarget.Machine)
             ' Avoids a doubled separator when the machine PATH already ends in ";". For example,
             ' "C:\A;" becomes "C:\A;<oledb>\bin;<oledb>;" and "C:\A" gets the ";" added first.
             If TNSPath.Trim.EndsWith(";") Then

@@ -16,8 +16,7 @@ Public Class ClsManagement
         End Try
     End Function
     Public Function ReturnMacID() As String
-        Dim lPcMacId As String
-        lPcMacId = ""
+        Dim lPcMacId As String = ""
         Dim mc As New ManagementClass("Win32_NetworkAdapterConfiguration")
         Dim moc As ManagementObjectCollection = mc.GetInstances()
         For Each oMo As ManagementObject In moc
@@ -36,12 +35,9 @@ Public Class ClsManagement
         Return lPcMacId
     End Function
     Public Function ReturnProcessorID() As String
-        Dim lPcProcessorId As String
-        lPcProcessorId = ""
+        Dim lPcProcessorId As String = ""
         Dim lMc As ManagementClass
         Dim lMoc As ManagementObjectCollection
-        Dim s As String
-        s = ""
         Try
             lMc = New ManagementClass("Win32_Processor")
             lMoc = lMc.GetInstances()
@@ -53,10 +49,9 @@ Public Class ClsManagement
                     Exit For
                 End If
             Next
-            s = lPcProcessorId
         Catch ex As Exception
-            s = "".ToString()
+            Return ""
         End Try
-        Return s
+        Return lPcProcessorId
     End Function
 End Class

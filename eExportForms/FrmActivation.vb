@@ -12,8 +12,7 @@ Public Class FrmActivation
 
     Private Sub CmdActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdActivate.Click
         Dim lSerZENREMEX As New BrateDex.SerZENREMEX
-        Dim lDs As New DataSet
-        Dim lDt As New DataTable
+        Dim lDs As DataSet
 
         If TxtActivationCode.Text = "" Then
             MsgBox("Please enter activation code, which you had received in your registered email inbox. If you had not received the activation code yet click on resend activation email option.", MsgBoxStyle.Information, My.Resources.ProjectName)
@@ -50,8 +49,8 @@ Public Class FrmActivation
 
     Private Sub FrmActivation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim lSerZENREMEX As New BrateDex.SerZENREMEX
-        Dim lDs As New DataSet
-        Dim lDt As New DataTable
+        Dim lDs As DataSet
+        Dim lDt As DataTable
 
         TxtUserEmail.Text = LUserEmail
 
@@ -74,8 +73,8 @@ Public Class FrmActivation
                                  ByVal e As System.Windows.Forms. _
                                  LinkLabelLinkClickedEventArgs) Handles LLResend.LinkClicked
         Dim lSerZENREMEX As New BrateDex.SerZENREMEX
-        Dim lDs As New DataSet
-        Dim lDt As New DataTable
+        Dim lDs As DataSet
+        Dim lDt As DataTable
 
         Try
             If LLResend.Text = "No more resend!!" Then

@@ -6,7 +6,7 @@ Public Class FrmForgetPassword
     ''' </summary>
     Private Sub CmdSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSend.Click
         Dim WebSerCBM As New BrateDex.SerCBM
-        Dim lDs As New DataSet
+        Dim lDs As DataSet
 
         If TxtUserEmail.Text.Trim = "" Then
             MsgBox("Please specify email address.", MsgBoxStyle.Information, My.Resources.ProjectName)

@@ -85,8 +85,7 @@ Public Class FrmOnlineLogin
         End If
 
         ' System is not registered with given user id
-        Dim TempProcRow As DataRow()
-        TempProcRow = ProcTable.Select("ProcID = '" & ProcID & "'")
+        Dim TempProcRow As DataRow() = ProcTable.Select("ProcID = '" & ProcID & "'")
 
         ' A new machine is accepted only while the registered count is below MaxAllowedProc. For
         ' example, with a maximum of 3 and 3 rows it is refused. The form itself displays
@@ -250,8 +249,8 @@ Public Class FrmOnlineLogin
         Try
             Dim StartDrivers As Process
             Dim ProcInfo As New ProcessStartInfo
-            ProcInfo.Arguments = ("CONFIGURE_OLEDB")
-            ProcInfo.FileName = ("YourERPDrivers.exe")
+            ProcInfo.Arguments = "CONFIGURE_OLEDB"
+            ProcInfo.FileName = "YourERPDrivers.exe"
             ProcInfo.WindowStyle = ProcessWindowStyle.Minimized
             ProcInfo.Verb = "runas"
             StartDrivers = Process.Start(ProcInfo)
@@ -331,8 +330,7 @@ Public Class FrmOnlineLogin
             CmdNext.Visible = True
             CmdBuyNow.Visible = True
 
-            Dim DaysLeft As Long = 0
-            DaysLeft = ReturnSubscriptionExpiryDays()
+            Dim DaysLeft As Long = ReturnSubscriptionExpiryDays()
             ' Negative means expired. From 0 to 30 the countdown is shown and the form waits for
             ' Next. Above 30 it goes straight on to the machine check and closes. For example, 12
             ' fills 12 of the bar's 30 steps.
@@ -366,8 +364,7 @@ Public Class FrmOnlineLogin
             End If
 
             ' System is not registered with given user id
-            Dim TempProcRow As DataRow()
-            TempProcRow = ProcTable.Select("ProcID = '" & ProcID & "'")
+            Dim TempProcRow As DataRow() = ProcTable.Select("ProcID = '" & ProcID & "'")
 
             If TempProcRow.Length = 0 Then
                 'check for exhausted
@@ -399,8 +396,7 @@ Public Class FrmOnlineLogin
     Private Function SaveProcessor() As Boolean
 
         Dim WebSerCBM As New BrateDex.SerCBM
-        Dim ClsManage As New ClsManagement
-        Dim CBMDS As New DataSet
+        Dim CBMDS As DataSet
         Try
             Dim VolSn, AddresID, ProcID, SysName As String
             VolSn = ClsManage.ReturnVolSerial
@@ -440,7 +436,7 @@ Public Class FrmOnlineLogin
     ''' </summary>
     Private Function ValidateUser() As Integer
         Dim WebSerCBM As New BrateDex.SerCBM
-        Dim UserInfoSet As New DataSet
+        Dim UserInfoSet As DataSet
         Dim UserActivate As New FrmActivation
 
         Try
@@ -511,9 +507,7 @@ Public Class FrmOnlineLogin
             Dim ConSdtSE As Date
             ConEnd = Date.Parse(UserTable.Rows(0).Item("SubEndDate"))
             ConSdtSE = Date.Parse(UserTable.Rows(0).Item("CurDate"))
-            Dim DaysRem As Long
-            DaysRem = DateDiff(DateInterval.Day, ConSdtSE.Date, ConEnd.Date)
-            Return DaysRem
+            Return DateDiff(DateInterval.Day, ConSdtSE.Date, ConEnd.Date)
         Catch ex As Exception
             Return 0
         End Try
@@ -572,8 +566,7 @@ Public Class FrmOnlineLogin
         CmdNext.Visible = True
         CmdBuyNow.Visible = True
 
-        Dim DaysLeft As Long = 0
-        DaysLeft = ReturnSubscriptionExpiryDays()
+        Dim DaysLeft As Long = ReturnSubscriptionExpiryDays()
 
         If DaysLeft < 0 Then
             MsgBox("Your eExport subscription has been expired. Cannot continue.", MsgBoxStyle.Information, My.Resources.ProjectName)
@@ -605,8 +598,7 @@ Public Class FrmOnlineLogin
         End If
 
         ' System is not registered with given user id
-        Dim TempProcRow As DataRow()
-        TempProcRow = ProcTable.Select("ProcID = '" & ProcID & "'")
+        Dim TempProcRow As DataRow() = ProcTable.Select("ProcID = '" & ProcID & "'")
 
         If TempProcRow.Length = 0 Then
             'check for exhausted

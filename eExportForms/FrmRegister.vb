@@ -45,7 +45,7 @@ Public Class FrmRegister
     ''' </summary>
     Private Sub CmdRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdRegister.Click
         Dim WebSerCBM As New BrateDex.SerCBM
-        Dim lDs As New DataSet
+        Dim lDs As DataSet
 
         If Not CanRegister() Then
             Exit Sub
