@@ -18,7 +18,7 @@ Module OracleOLEDB
                 If My.Application.CommandLineArgs.Item(0).ToUpper = "CONFIGURE_OLEDB" Then
                     If InstallConfigureOLEdb() Then
                         ' FirstTime is cleared only after both scripts succeeded and PATH was updated.
-                        SetRegistryValuetrue()
+                        SetFirstTimeFalse()
                     Else
                         MsgBox("Unable to register oracle oledb driver.", MsgBoxStyle.Critical Or MsgBoxStyle.Information, "eExport")
                     End If
@@ -37,7 +37,7 @@ Module OracleOLEDB
         End Try
     End Sub
 
-    Private Function SetRegistryValuetrue() As Boolean
+    Private Function SetFirstTimeFalse() As Boolean
         Try
             ' If Software\pritador is missing, OpenSubKey returns Nothing and the error is shown.
             My.Computer.Registry.CurrentUser.OpenSubKey("Software", True).OpenSubKey("pritador", True).SetValue("FirstTime", "false")
@@ -50,7 +50,7 @@ Module OracleOLEDB
 
     Private Function InstallConfigureOLEdb() As Boolean
         Dim Installer As String = ""
-        Dim InstallBatch As String = ""
+        Dim OledbShortPath As String = ""
         Dim ConfigBatch As String = ""
         Dim FilePath As String = ""
         Dim DirShortPath As String = ""
@@ -69,11 +69,11 @@ Module OracleOLEDB
             FilePath = Path.Combine(Installer, "oledb")
             ' The copy target must exist before its short path can be looked up.
             Directory.CreateDirectory(FilePath)
-            InstallBatch = ReturnShortPath(FilePath)
+            OledbShortPath = ReturnShortPath(FilePath)
 
             Dim XcopyInfo As New ProcessStartInfo
             XcopyInfo.WorkingDirectory = DirShortPath
-            XcopyInfo.Arguments = "oledb " + InstallBatch + " yourerphome true"
+            XcopyInfo.Arguments = "oledb " + OledbShortPath + " yourerphome true"
             XcopyInfo.FileName = InstallerPhysicalPath
             XcopyInfo.WindowStyle = ProcessWindowStyle.Hidden
             Dim XcopyProcess As Process = Process.Start(XcopyInfo)
@@ -88,7 +88,7 @@ Module OracleOLEDB
             ConfigBatch = ReturnShortPath(FilePath)
 
             Dim procInfo As New ProcessStartInfo
-            procInfo.WorkingDirectory = InstallBatch
+            procInfo.WorkingDirectory = OledbShortPath
             procInfo.Arguments = " oledb yourerphome true"
             procInfo.FileName = ConfigBatch
             procInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -97,17 +97,17 @@ Module OracleOLEDB
             If ConfigOleDBProcess.ExitCode <> 0 Then Return False
             ConfigOleDBProcess.Dispose()
 
-            Dim TNSPath As String = System.Environment.GetEnvironmentVariable("PATH", EnvironmentVariableTarget.Machine)
+            Dim MachinePath As String = System.Environment.GetEnvironmentVariable("PATH", EnvironmentVariableTarget.Machine)
             ' Avoids a doubled separator when the machine PATH already ends in ";". For example,
             ' "C:\A;" becomes "C:\A;<oledb>\bin;<oledb>;" and "C:\A" gets the ";" added first.
-            If TNSPath.Trim.EndsWith(";") Then
-                TNSPath = TNSPath & Path.Combine(InstallBatch, "bin") & ";" & InstallBatch & ";"
+            If MachinePath.Trim.EndsWith(";") Then
+                MachinePath = MachinePath & Path.Combine(OledbShortPath, "bin") & ";" & OledbShortPath & ";"
             Else
-                TNSPath = TNSPath & ";" & Path.Combine(InstallBatch, "bin") & ";" & InstallBatch & ";"
+                MachinePath = MachinePath & ";" & Path.Combine(OledbShortPath, "bin") & ";" & OledbShortPath & ";"
             End If
             ' Writing the machine-level variable can throw. The error is shown and False is
             ' returned, so FirstTime is not updated.
-            System.Environment.SetEnvironmentVariable("PATH", TNSPath, EnvironmentVariableTarget.Machine)
+            System.Environment.SetEnvironmentVariable("PATH", MachinePath, EnvironmentVariableTarget.Machine)
             Return True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "eExport - Install Configure OLEdb")

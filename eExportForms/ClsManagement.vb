@@ -8,9 +8,9 @@ Public Class ClsManagement
     Public Function ReturnVolSerial() As String
         Try
             ' Always queries drive C:, wherever Windows is installed.
-            Dim lSerialNum As ManagementObject = New ManagementObject("win32_logicaldisk.deviceid=""" & "C:" & """")
-            lSerialNum.Get()
-            Return lSerialNum("VolumeSerialNumber").ToString()
+            Dim lLogicalDisk As ManagementObject = New ManagementObject("win32_logicaldisk.deviceid=""" & "C:" & """")
+            lLogicalDisk.Get()
+            Return lLogicalDisk("VolumeSerialNumber").ToString()
         Catch ex As Exception
             Return ""
         End Try

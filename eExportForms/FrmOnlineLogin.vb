@@ -31,38 +31,38 @@ Public Class FrmOnlineLogin
     ''' empty string, without even the status.
     ''' </summary>
     Private Function ReturnStrFromTable(ByVal StatusStr As String) As String
-        Dim ValutStr As New System.Text.StringBuilder
+        Dim RecordStr As New System.Text.StringBuilder
         If UserTable.Rows.Count > 0 Then
 
-            ValutStr.Append(StatusStr)
-            ValutStr.Append(Chr(27))
-            ValutStr.Append(UserTable.Rows(0).Item("UserID").ToString)
-            ValutStr.Append(Chr(27))
-            ValutStr.Append(UserTable.Rows(0).Item("UserEmail").ToString)
-            ValutStr.Append(Chr(27))
-            ValutStr.Append(UserTable.Rows(0).Item("DisplayName").ToString)
-            ValutStr.Append(Chr(27))
-            ValutStr.Append(UserTable.Rows(0).Item("IsPaid").ToString)
-            ValutStr.Append(Chr(27))
+            RecordStr.Append(StatusStr)
+            RecordStr.Append(Chr(27))
+            RecordStr.Append(UserTable.Rows(0).Item("UserID").ToString)
+            RecordStr.Append(Chr(27))
+            RecordStr.Append(UserTable.Rows(0).Item("UserEmail").ToString)
+            RecordStr.Append(Chr(27))
+            RecordStr.Append(UserTable.Rows(0).Item("DisplayName").ToString)
+            RecordStr.Append(Chr(27))
+            RecordStr.Append(UserTable.Rows(0).Item("IsPaid").ToString)
+            RecordStr.Append(Chr(27))
             ' Dates are re-emitted as dd/MMM/yyyy, and the month abbreviation follows the current
             ' culture.
-            ValutStr.Append(Date.Parse(UserTable.Rows(0).Item("SubStartDate")).ToString("dd/MMM/yyyy"))
-            ValutStr.Append(Chr(27))
-            ValutStr.Append(Date.Parse(UserTable.Rows(0).Item("SubEndDate")).ToString("dd/MMM/yyyy"))
-            ValutStr.Append(Chr(27))
-            ValutStr.Append(Date.Parse(UserTable.Rows(0).Item("CurDate")).ToString("dd/MMM/yyyy"))
-            ValutStr.Append(Chr(27))
-            ValutStr.Append(UserTable.Rows(0).Item("UniqueID").ToString)
-            ValutStr.Append(Chr(27))
-            ValutStr.Append(UserTable.Rows(0).Item("AllowedProc").ToString)
-            ValutStr.Append(Chr(27))
-            ValutStr.Append(UserTable.Rows(0).Item("MaxAllowedProc").ToString)
-            ValutStr.Append(Chr(27))
+            RecordStr.Append(Date.Parse(UserTable.Rows(0).Item("SubStartDate")).ToString("dd/MMM/yyyy"))
+            RecordStr.Append(Chr(27))
+            RecordStr.Append(Date.Parse(UserTable.Rows(0).Item("SubEndDate")).ToString("dd/MMM/yyyy"))
+            RecordStr.Append(Chr(27))
+            RecordStr.Append(Date.Parse(UserTable.Rows(0).Item("CurDate")).ToString("dd/MMM/yyyy"))
+            RecordStr.Append(Chr(27))
+            RecordStr.Append(UserTable.Rows(0).Item("UniqueID").ToString)
+            RecordStr.Append(Chr(27))
+            RecordStr.Append(UserTable.Rows(0).Item("AllowedProc").ToString)
+            RecordStr.Append(Chr(27))
+            RecordStr.Append(UserTable.Rows(0).Item("MaxAllowedProc").ToString)
+            RecordStr.Append(Chr(27))
             ' This is the count loaded at validation; a machine SaveProcessor registered just
             ' before this call is not included.
-            ValutStr.Append(ProcTable.Rows.Count.ToString)
+            RecordStr.Append(ProcTable.Rows.Count.ToString)
         End If
-        Return ValutStr.ToString
+        Return RecordStr.ToString
     End Function
 
     ''' <summary>
@@ -73,11 +73,11 @@ Public Class FrmOnlineLogin
 
         'Check for Current system Existance
         Dim ProcID As String = ClsManage.ReturnProcessorID
-        Dim AddID As String = ClsManage.ReturnMacID
+        Dim MacID As String = ClsManage.ReturnMacID
         ' The machine key is the processor ID followed by the MAC ID. SaveProcessor builds its key
         ' in the same order, and the ProcTable lookup only matches if the two agree. The key is
         ' empty only when both parts are empty.
-        ProcID = ProcID + AddID
+        ProcID = ProcID + MacID
 
         If ProcID = "" Then
             MsgBox("Unable to read values from your system. Please try again.", MsgBoxStyle.Information, My.Resources.ProjectName)
@@ -200,11 +200,11 @@ Public Class FrmOnlineLogin
     ''' and 66+7=73, which is "GI".
     ''' </summary>
     Public Function EncriptPass(ByVal PassText As String) As String
-        Dim CBTStr As String = ""
+        Dim ResultStr As String = ""
         For K As Integer = 0 To Len(PassText) - 1
-            CBTStr = CBTStr & Chr(Asc((Mid(PassText, K + 1, 1))) + K + 6)
+            ResultStr = ResultStr & Chr(Asc((Mid(PassText, K + 1, 1))) + K + 6)
         Next
-        Return CBTStr
+        Return ResultStr
     End Function
     
     Private Sub FrmOnlineLogin_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -306,11 +306,11 @@ Public Class FrmOnlineLogin
     ''' </summary>
     Public Function DecriptPass(ByVal PassText As String) As String
 
-        Dim CBTStr As String = ""
+        Dim ResultStr As String = ""
         For K As Integer = 0 To Len(PassText) - 1
-            CBTStr = CBTStr & Chr(Asc((Mid(PassText, K + 1, 1))) - K - 6)
+            ResultStr = ResultStr & Chr(Asc((Mid(PassText, K + 1, 1))) - K - 6)
         Next
-        Return CBTStr
+        Return ResultStr
     End Function
     ''' <summary>
     ''' The timer is disabled first so it fires only once. A failed check re-enables manual entry.
@@ -355,8 +355,8 @@ Public Class FrmOnlineLogin
 
             'Check for Current system Existance
             Dim ProcID As String = ClsManage.ReturnProcessorID
-            Dim AddID As String = ClsManage.ReturnMacID
-            ProcID = ProcID + AddID
+            Dim MacID As String = ClsManage.ReturnMacID
+            ProcID = ProcID + MacID
 
             If ProcID = "" Then
                 MsgBox("Unable to read values from your system. Please try again.", MsgBoxStyle.Information, My.Resources.ProjectName)
@@ -398,14 +398,14 @@ Public Class FrmOnlineLogin
         Dim WebSerCBM As New BrateDex.SerCBM
         Dim CBMDS As DataSet
         Try
-            Dim VolSn, AddresID, ProcID, SysName As String
+            Dim VolSn, MacID, ProcID, SysName As String
             VolSn = ClsManage.ReturnVolSerial
-            AddresID = ClsManage.ReturnMacID
+            MacID = ClsManage.ReturnMacID
             ProcID = ClsManage.ReturnProcessorID
             SysName = My.Computer.Name
-            ProcID = ProcID + AddresID
+            ProcID = ProcID + MacID
 
-            CBMDS = WebSerCBM.SaveAndValidateProcessor(CDec(UserTable.Rows(0).Item("UserID")), VolSn, AddresID, ProcID, SysName)
+            CBMDS = WebSerCBM.SaveAndValidateProcessor(CDec(UserTable.Rows(0).Item("UserID")), VolSn, MacID, ProcID, SysName)
             If CBMDS.Tables.Contains("ErrorTable") Then
                 Return False
             Else
@@ -464,7 +464,7 @@ Public Class FrmOnlineLogin
             ' ProcTable is replaced only after the account has passed the verification check.
             ProcTable = UserInfoSet.Tables("ProcTable")
 
-            Dim SdtSE, ConStart, ConEnd As DateTime
+            Dim ConCur, ConStart, ConEnd As DateTime
             If Not DateTime.TryParse(UserTable.Rows(0).Item("SubStartDate"), ConStart) Then
                 MsgBox("Unexpected Error!!", MsgBoxStyle.Information, My.Resources.ProjectName)
                 Return False
@@ -474,7 +474,7 @@ Public Class FrmOnlineLogin
                 Return False
             End If
 
-            If Not DateTime.TryParse(UserTable.Rows(0).Item("CurDate"), SdtSE) Then
+            If Not DateTime.TryParse(UserTable.Rows(0).Item("CurDate"), ConCur) Then
                 MsgBox("Unexpected Error!!", MsgBoxStyle.Information, My.Resources.ProjectName)
                 Return False
             End If
@@ -504,10 +504,10 @@ Public Class FrmOnlineLogin
 
         Try
             Dim ConEnd As Date
-            Dim ConSdtSE As Date
+            Dim ConCur As Date
             ConEnd = Date.Parse(UserTable.Rows(0).Item("SubEndDate"))
-            ConSdtSE = Date.Parse(UserTable.Rows(0).Item("CurDate"))
-            Return DateDiff(DateInterval.Day, ConSdtSE.Date, ConEnd.Date)
+            ConCur = Date.Parse(UserTable.Rows(0).Item("CurDate"))
+            Return DateDiff(DateInterval.Day, ConCur.Date, ConEnd.Date)
         Catch ex As Exception
             Return 0
         End Try
@@ -589,8 +589,8 @@ Public Class FrmOnlineLogin
 
         'Check for Current system Existance
         Dim ProcID As String = ClsManage.ReturnProcessorID
-        Dim AddID As String = ClsManage.ReturnMacID
-        ProcID = ProcID + AddID
+        Dim MacID As String = ClsManage.ReturnMacID
+        ProcID = ProcID + MacID
 
         If ProcID = "" Then
             MsgBox("Unable to read values from your system. Please try again.", MsgBoxStyle.Information, My.Resources.ProjectName)
