@@ -1,8 +1,5 @@
-Imports System.Net.Sockets
 Imports System.Text
-Imports System.DateTime
 Imports Microsoft.Win32
-Imports System.Data.SqlClient
 Imports System.Security.Cryptography
 
 ''' <summary>
@@ -31,7 +28,7 @@ Public Class FrmOnlineLogin
     ''' empty string, without even the status.
     ''' </summary>
     Private Function ReturnStrFromTable(ByVal StatusStr As String) As String
-        Dim RecordStr As New System.Text.StringBuilder
+        Dim RecordStr As New StringBuilder
         If UserTable.Rows.Count > 0 Then
 
             RecordStr.Append(StatusStr)
@@ -225,7 +222,7 @@ Public Class FrmOnlineLogin
     Private Function IsFirstTimeRunning() As Boolean
         Dim chkFirstTime As String = ""
         Try
-            Using SoftwareKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software"), PritadorKey As Microsoft.Win32.RegistryKey = SoftwareKey.OpenSubKey("pritador")
+            Using SoftwareKey As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software"), PritadorKey As RegistryKey = SoftwareKey.OpenSubKey("pritador")
                 chkFirstTime = PritadorKey.GetValue("FirstTime").ToString
             End Using
             If chkFirstTime = "" Then
