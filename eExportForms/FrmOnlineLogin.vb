@@ -227,7 +227,7 @@ Public Class FrmOnlineLogin
             End Using
             If chkFirstTime = "" Then
                 Return True
-            ElseIf chkFirstTime.ToUpper = "true".ToUpper Then
+            ElseIf chkFirstTime.ToUpper = "TRUE" Then
                 Return True
             Else
                 Return False
